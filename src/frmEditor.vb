@@ -1,0 +1,34 @@
+Public Class frmEditor
+
+
+
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveFile.Click
+        Me.SaveFileDialog1.ShowDialog()
+    End Sub
+
+    Private Sub SaveFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
+        ' FileOk fires only once the user confirms a name, never on cancel; this constructor
+        ' overwrites any existing file as UTF-8.
+        Dim thingy As New IO.StreamWriter(SaveFileDialog1.FileName)
+        thingy.Write(txtEditorWindow.Text)
+        thingy.Close()
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpenFile.Click
+        Me.OpenFileDialog1.ShowDialog()
+    End Sub
+
+    Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
+        Dim ThingeyMaJig As New IO.StreamReader(OpenFileDialog1.FileName)
+        ' Replaces all editor text; the reader assumes UTF-8 unless a byte order mark says
+        ' otherwise.
+        txtEditorWindow.Text = ThingeyMaJig.ReadToEnd()
+        ThingeyMaJig.Close()
+    End Sub
+
+    Private Sub frmEditor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+End Class
