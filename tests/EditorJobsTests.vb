@@ -49,4 +49,37 @@ Public Class EditorJobsTests
         Assert.Equal(New UTF8Encoding(False).GetBytes(content), File.ReadAllBytes(path))
         File.Delete(path)
     End Sub
+
+    <Fact>
+    Public Sub CancellingEitherDialogChangesNothing()
+        Dim path = IO.Path.GetTempFileName()
+        File.WriteAllText(path, "held before")
+        Using editor As New frmEditor()
+            editor.Show()
+            editor.txtEditorWindow.Text = "typed"
+            editor.OpenFileDialog1.FileName = path
+            editor.SaveFileDialog1.FileName = path
+            For Each button In {editor.cmdOpenFile, editor.cmdSaveFile}
+                Dim shown = False
+                ' Closes the dialog that the click shows, as the user's Cancel does.
+                Dim cancel As EventHandler =
+                    Sub()
+                        For Each dialogForm As Form In Application.OpenForms
+                            If dialogForm IsNot editor AndAlso dialogForm.Visible Then
+                                shown = True
+                                dialogForm.Close()
+                                Exit For
+                            End If
+                        Next
+                    End Sub
+                AddHandler Application.Idle, cancel
+                button.PerformClick()
+                RemoveHandler Application.Idle, cancel
+                Assert.True(shown)
+            Next
+            Assert.Equal("typed", editor.txtEditorWindow.Text)
+        End Using
+        Assert.Equal("held before", File.ReadAllText(path))
+        File.Delete(path)
+    End Sub
 End Class
