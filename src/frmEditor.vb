@@ -10,9 +10,9 @@ Public Class frmEditor
     Private Sub SaveFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
         ' FileOk fires only once the user confirms a name, never on cancel; this constructor
         ' overwrites any existing file as UTF-8.
-        Dim thingy As New IO.StreamWriter(SaveFileDialog1.FileName)
-        thingy.Write(txtEditorWindow.Text)
-        thingy.Close()
+        Using thingy As New IO.StreamWriter(SaveFileDialog1.FileName)
+            thingy.Write(txtEditorWindow.Text)
+        End Using
 
     End Sub
 
@@ -21,11 +21,11 @@ Public Class frmEditor
     End Sub
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
-        Dim ThingeyMaJig As New IO.StreamReader(OpenFileDialog1.FileName)
-        ' Replaces all editor text; the reader assumes UTF-8 unless a byte order mark says
-        ' otherwise.
-        txtEditorWindow.Text = ThingeyMaJig.ReadToEnd()
-        ThingeyMaJig.Close()
+        Using ThingeyMaJig As New IO.StreamReader(OpenFileDialog1.FileName)
+            ' Replaces all editor text; the reader assumes UTF-8 unless a byte order mark says
+            ' otherwise.
+            txtEditorWindow.Text = ThingeyMaJig.ReadToEnd()
+        End Using
     End Sub
 
     Private Sub frmEditor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
