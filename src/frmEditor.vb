@@ -10,8 +10,8 @@ Public Class frmEditor
     Private Sub SaveFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
         ' FileOk fires only once the user confirms a name, never on cancel; this constructor
         ' overwrites any existing file as UTF-8.
-        Using thingy As New IO.StreamWriter(SaveFileDialog1.FileName)
-            thingy.Write(txtEditorWindow.Text)
+        Using writer As New IO.StreamWriter(SaveFileDialog1.FileName)
+            writer.Write(txtEditorWindow.Text)
         End Using
 
     End Sub
@@ -21,10 +21,10 @@ Public Class frmEditor
     End Sub
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
-        Using ThingeyMaJig As New IO.StreamReader(OpenFileDialog1.FileName)
+        Using reader As New IO.StreamReader(OpenFileDialog1.FileName)
             ' Replaces all editor text; the reader assumes UTF-8 unless a byte order mark says
             ' otherwise.
-            txtEditorWindow.Text = ThingeyMaJig.ReadToEnd()
+            txtEditorWindow.Text = reader.ReadToEnd()
         End Using
     End Sub
 
