@@ -3,7 +3,7 @@ Public Class frmEditor
 
 
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveFile.Click
+    Private Sub cmdSaveFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveFile.Click
         Me.SaveFileDialog1.ShowDialog()
     End Sub
 
@@ -16,7 +16,7 @@ Public Class frmEditor
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpenFile.Click
+    Private Sub cmdOpenFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpenFile.Click
         Me.OpenFileDialog1.ShowDialog()
     End Sub
 
